@@ -1,6 +1,18 @@
 Partial Public Class EasyBCD
     Inherits System.Windows.Forms.Form
 
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
     'NOTE: The following procedure is required by the Windows Form Designer
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
@@ -1802,4 +1814,150 @@ Partial Public Class EasyBCD
         Me.PerformLayout()
 
     End Sub
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents Utilities As System.Windows.Forms.Button
+    Friend WithEvents ManageBootloader As System.Windows.Forms.Button
+    Friend WithEvents AdvancedOptions As System.Windows.Forms.Button
+    Friend WithEvents ChangeEntries As System.Windows.Forms.Button
+    Friend WithEvents ConfigureBCD As System.Windows.Forms.Button
+    Friend WithEvents ViewSettings As System.Windows.Forms.Button
+    Friend WithEvents StatusBar As System.Windows.Forms.StatusStrip
+    Friend WithEvents Progress As System.Windows.Forms.ToolStripProgressBar
+    Friend WithEvents StatusLabel As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents FileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RescanBCDStoreToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CheckForUpdatesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OptionsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EditLegacyEntriesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RestartComputerToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HelpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DocumentationToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SupportToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SubmitABugToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents PrivacyPolicyToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AboutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Uninstall As System.Windows.Forms.RadioButton
+    Friend WithEvents Reinstall As System.Windows.Forms.RadioButton
+    Friend WithEvents FileFinder As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents TabManageBootloader As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBox9 As System.Windows.Forms.GroupBox
+    Friend WithEvents BackupInfo As System.Windows.Forms.TextBox
+    Friend WithEvents RestoreBrowse As System.Windows.Forms.Button
+    Friend WithEvents RestorePath As System.Windows.Forms.TextBox
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Restore As System.Windows.Forms.Button
+    Friend WithEvents Backup As System.Windows.Forms.Button
+    Friend WithEvents BackupBrowse As System.Windows.Forms.Button
+    Friend WithEvents SavePath As System.Windows.Forms.TextBox
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox11 As System.Windows.Forms.GroupBox
+    Friend WithEvents WriteMBR As System.Windows.Forms.Button
+    Friend WithEvents InstallNT As System.Windows.Forms.RadioButton
+    Friend WithEvents InstallLH As System.Windows.Forms.RadioButton
+    Friend WithEvents TabAdvancedOptions As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBox8 As System.Windows.Forms.GroupBox
+    Friend WithEvents AdvancedApply As System.Windows.Forms.Button
+    Friend WithEvents LimCPU As System.Windows.Forms.NumericUpDown
+    Friend WithEvents DeductMem As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents SOS As System.Windows.Forms.CheckBox
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents BootDebug As System.Windows.Forms.CheckBox
+    Friend WithEvents KernelDebug As System.Windows.Forms.CheckBox
+    Friend WithEvents NX As System.Windows.Forms.CheckBox
+    Friend WithEvents PAE As System.Windows.Forms.CheckBox
+    Friend WithEvents NoDriverVerify As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox7 As System.Windows.Forms.GroupBox
+    Friend WithEvents LHList As System.Windows.Forms.ComboBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents TabChangeEntries As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
+    Friend WithEvents Platform As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents WindowsVersion As System.Windows.Forms.ComboBox
+    Friend WithEvents DriveHelp2 As System.Windows.Forms.Button
+    Friend WithEvents WindowsAdd As System.Windows.Forms.Button
+    Friend WithEvents EntryName As System.Windows.Forms.TextBox
+    Friend WithEvents EntryDrive As System.Windows.Forms.TextBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents TabPage4 As System.Windows.Forms.TabPage
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents lBootloader As System.Windows.Forms.ComboBox
+    Friend WithEvents lDrive As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents lPartition As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents LinuxName As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents Drive_number_help As System.Windows.Forms.Button
+    Friend WithEvents LinuxAdd As System.Windows.Forms.Button
+    Friend WithEvents TabPage5 As System.Windows.Forms.TabPage
+    Friend WithEvents mDriveHelp As System.Windows.Forms.Button
+    Friend WithEvents mDrive As System.Windows.Forms.NumericUpDown
+    Friend WithEvents mPartition As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents Mac_man As System.Windows.Forms.RadioButton
+    Friend WithEvents Mac_auto As System.Windows.Forms.RadioButton
+    Friend WithEvents MacVersion As System.Windows.Forms.ComboBox
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents MacName As System.Windows.Forms.TextBox
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents MacAdd As System.Windows.Forms.Button
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents NeoGrub_Config As System.Windows.Forms.Button
+    Friend WithEvents NeoGrub As System.Windows.Forms.Button
+    Friend WithEvents NGTalk As System.Windows.Forms.TextBox
+    Friend WithEvents Icons As System.Windows.Forms.ImageList
+    Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
+    Friend WithEvents EntryList As System.Windows.Forms.ListBox
+    Friend WithEvents SaveOrder As System.Windows.Forms.Button
+    Friend WithEvents MoveDown As System.Windows.Forms.Button
+    Friend WithEvents Delete As System.Windows.Forms.Button
+    Friend WithEvents MoveUp As System.Windows.Forms.Button
+    Friend WithEvents TabConfigureBCD As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents EntrySettings As System.Windows.Forms.Button
+    Friend WithEvents DriveHelp As System.Windows.Forms.Button
+    Friend WithEvents NewName As System.Windows.Forms.TextBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents NewDrive As System.Windows.Forms.TextBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents EntryOS As System.Windows.Forms.ComboBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents GlobalSettings As System.Windows.Forms.Button
+    Friend WithEvents BootTimeout As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents DefaultOS As System.Windows.Forms.ComboBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents TabViewSettings As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents WordWrap As System.Windows.Forms.CheckBox
+    Friend WithEvents Detailed As System.Windows.Forms.RadioButton
+    Friend WithEvents Overview As System.Windows.Forms.RadioButton
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents BCDbox As System.Windows.Forms.RichTextBox
+    Friend WithEvents Tabs As System.Windows.Forms.TabControl
+    Friend WithEvents TabUtilities As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBox10 As System.Windows.Forms.GroupBox
+    Friend WithEvents UtilityDescription As System.Windows.Forms.TextBox
+    Friend WithEvents UtilityName As System.Windows.Forms.Label
+    Friend WithEvents ControlPanel As System.Windows.Forms.Button
+    Friend WithEvents UtilityImages As System.Windows.Forms.ImageList
+    Friend WithEvents SecurityCenter As System.Windows.Forms.Button
+    Friend WithEvents SystemRestore As System.Windows.Forms.Button
+    Friend WithEvents TweakVI As System.Windows.Forms.Button
+    Friend WithEvents PowerConsole As System.Windows.Forms.Button
+    Friend WithEvents SystemInfo As System.Windows.Forms.Button
+    Friend WithEvents Expire As System.Windows.Forms.Timer
+    Friend WithEvents UpdateChecker As System.ComponentModel.BackgroundWorker
 End Class
