@@ -6,7 +6,7 @@ top=$(cd "$(dirname "$0")" && pwd)
 if [ -z "${DISPLAY:-}" ]; then exec xvfb-run -a -s "-screen 0 1024x768x24" "$0" "$@"; fi
 run="$top/run"
 mkdir -p "$run"
-export PATH="$top/stubs:$PATH" MONO_IOMAP=all STUBS_LOG="$run/stubs.log" DD_DISKS="$top/stubs/disks"
+export PATH="$top/stubs:$PATH" STUBS_LOG="$run/stubs.log" DD_DISKS="$top/stubs/disks"
 case "${1:-}" in
 EasyBCD)
   dotnet build "$top/001_EasyBCD/src" -v q -nologo >/dev/null

@@ -8,7 +8,7 @@ dotnet build All.slnx -v q -nologo || exit 1
 packages=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')
 runner="$packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
 mkdir -p run
-export MONO_IOMAP=all XDG_CONFIG_HOME="$top/run/config" XDG_DATA_HOME="$top/run/config"
+export XDG_CONFIG_HOME="$top/run/config" XDG_DATA_HOME="$top/run/config"
 rm -rf run/config run/results.xml
 xvfb-run -a -s "-screen 0 1024x768x24" mono "$runner" \
   001_EasyBCD/tests/bin/Debug/net48/EasyBCD.Tests.dll \

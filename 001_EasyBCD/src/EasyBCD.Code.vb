@@ -61,7 +61,8 @@ Partial Public Class EasyBCD
     End Sub
 
     ''' <summary>
-    ''' Runs bcdedit with the arguments given and waits for it.
+    ''' Runs bcdedit with the arguments given and waits for it. Arguments that hold backslashes are
+    ''' quoted, as Mono splits a command line as a POSIX shell does.
     ''' </summary>
     Private Sub Edit(ByVal Arguments As String)
         InvisibleRun(BCD.BCDedit, Arguments)
@@ -82,7 +83,7 @@ Partial Public Class EasyBCD
     Private Sub AddBootSector(ByVal Name As String, ByVal Path As String)
         Dim ID As String = CreateEntry(Name, "bootsector")
         Edit("/set " & ID & " device partition=" & BootDevice)
-        Edit("/set " & ID & " path " & Path)
+        Edit("/set " & ID & " path """ & Path & """")
         Edit("/displayorder " & ID & " /addlast")
     End Sub
 
@@ -92,7 +93,7 @@ Partial Public Class EasyBCD
     ''' </summary>
     Private Sub AddLoader(ByVal Name As String, ByVal File As String, ByVal Drive As Integer, ByVal Partition As Integer)
         IO.Directory.CreateDirectory(BootDevice & "\NST")
-        InvisibleRun("dd.exe", "if=\\?\Device\Harddisk" & Drive & "\Partition" & Partition & " of=""" & BootDevice & "\NST\" & File & """ bs=512 count=1")
+        InvisibleRun("dd.exe", """if=\\?\Device\Harddisk" & Drive & "\Partition" & Partition & """ of=""" & BootDevice & "\NST\" & File & """ bs=512 count=1")
         AddBootSector(Name, "\NST\" & File)
         RefreshBCD()
         Tab2()
@@ -103,7 +104,7 @@ Partial Public Class EasyBCD
     ''' Copies the first sector of a disk with dd, which holds its partition table.
     ''' </summary>
     Private Function ReadSector0(ByVal Drive As Integer, ByVal File As String) As Byte()
-        InvisibleRun("dd.exe", "if=\\?\Device\Harddisk" & Drive & "\Partition0 of=""" & File & """ bs=512 count=1")
+        InvisibleRun("dd.exe", """if=\\?\Device\Harddisk" & Drive & "\Partition0"" of=""" & File & """ bs=512 count=1")
         Return IO.File.ReadAllBytes(File)
     End Function
 
@@ -327,13 +328,13 @@ Partial Public Class EasyBCD
         If WindowsVersion.SelectedIndex = 0 Then
             ID = CreateEntry(EntryName.Text, "osloader")
             Edit("/set " & ID & " osdevice " & Drive)
-            Edit("/set " & ID & " path \Windows\system32\winload.exe")
-            Edit("/set " & ID & " systemroot \Windows")
+            Edit("/set " & ID & " path ""\Windows\system32\winload.exe""")
+            Edit("/set " & ID & " systemroot ""\Windows""")
         Else
             'The legacy entry is made once; it starts ntldr, whose own menu is boot.ini.
             Edit("/create {ntldr} /d """ & EntryName.Text & """")
             Edit("/set {ntldr} description """ & EntryName.Text & """")
-            Edit("/set {ntldr} path \ntldr")
+            Edit("/set {ntldr} path ""\ntldr""")
         End If
         Edit("/set " & ID & " device " & Drive)
         Edit("/displayorder " & ID & " /addlast")
@@ -414,7 +415,7 @@ Partial Public Class EasyBCD
             Status("NeoGrub was removed.")
         Else
             IO.Directory.CreateDirectory(Folder)
-            IO.File.Copy(IO.Path.Combine(Application.StartupPath, "Stage1"), Folder & "Stage1", True)
+            IO.File.Copy(IO.Path.Combine(My.Application.Info.DirectoryPath, "Stage1"), Folder & "Stage1", True)
             IO.File.WriteAllText(Folder & "menu.lst", "# NeoGrub configuration file" & vbLf & "default 0" & vbLf & "timeout 5" & vbLf)
             AddBootSector("NeoGrub Bootloader", "\NST\Stage1")
             Status("NeoGrub was installed.")
@@ -424,7 +425,7 @@ Partial Public Class EasyBCD
     End Sub
 
     Private Sub NeoGrub_Config_Click(ByVal sender As Object, ByVal e As EventArgs) Handles NeoGrub_Config.Click
-        Run.Run("notepad.exe", BootDevice & "\NST\menu.lst")
+        Run.Run("notepad.exe", """" & BootDevice & "\NST\menu.lst""")
     End Sub
 
     '----- Advanced Options -----
@@ -584,7 +585,7 @@ Partial Public Class EasyBCD
     End Sub
 
     Private Sub EditLegacyEntriesToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles EditLegacyEntriesToolStripMenuItem.Click
-        Run.Run("notepad.exe", My.Settings.LegacyIni)
+        Run.Run("notepad.exe", """" & My.Settings.LegacyIni & """")
     End Sub
 
     Private Sub RestartComputerToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles RestartComputerToolStripMenuItem.Click

@@ -8,12 +8,14 @@ Module Stand
     Public ReadOnly Log As String = IO.Path.Combine(Folder, "stubs.log")
     Public ReadOnly Settings As Global.EasyBCD.My.MySettings = Global.EasyBCD.My.MySettings.Default
     Public Dialogs As New List(Of String)
+    Private Pending As Timer
 
     ''' <summary>
     ''' Shows the form on a copy of Store (a file of stubs/, else a path), once Setup has changed
     ''' the settings that the start reads.
     ''' </summary>
     Public Function Start(Optional ByVal Store As String = "sample-store.json", Optional ByVal Setup As Action = Nothing) As Global.EasyBCD.EasyBCD
+        Environment.CurrentDirectory = IO.Path.GetTempPath()
         If IO.Directory.Exists(Folder) Then IO.Directory.Delete(Folder, True)
         IO.Directory.CreateDirectory(Folder)
         IO.File.Copy(IO.Path.Combine(Stubs, Store), IO.Path.Combine(Folder, "store.json"))
@@ -26,6 +28,8 @@ Module Stand
         Settings.Reset()
         If Setup IsNot Nothing Then Setup()
         Dialogs.Clear()
+        If Pending IsNot Nothing Then Pending.Dispose()
+        Threading.SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
         Global.EasyBCD.My.MyProject.Forms.EasyBCD = Nothing
         Dim Form As Global.EasyBCD.EasyBCD = Global.EasyBCD.My.MyProject.Forms.EasyBCD
         Form.Show()
@@ -38,6 +42,7 @@ Module Stand
     ''' </summary>
     Public Sub WhenDialog(ByVal Action As Action(Of Form))
         Dim Timer As New Timer With {.Interval = 50}
+        Pending = Timer
         AddHandler Timer.Tick, Sub()
                                    For Each Open As Form In Application.OpenForms
                                        If Open.Modal Then
@@ -74,6 +79,17 @@ Module Stand
         Listing = Process.StandardOutput.ReadToEnd()
         Process.WaitForExit()
     End Function
+
+    ''' <summary>
+    ''' Waits until the stand-ins of the programs started have recorded Line.
+    ''' </summary>
+    Public Sub AssertRecorded(ByVal Line As String)
+        Dim Until As Date = Now.AddSeconds(10)
+        Do Until Now > Until OrElse (Recorded().Contains(Line & vbLf))
+            Threading.Thread.Sleep(50)
+        Loop
+        Assert.Contains(Line & vbLf, Recorded())
+    End Sub
 
     Public Function Recorded() As String
         Return If(IO.File.Exists(Log), IO.File.ReadAllText(Log), "")
