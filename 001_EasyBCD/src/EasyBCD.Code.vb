@@ -123,13 +123,17 @@ Partial Public Class EasyBCD
         Return Now >= DateAdd(New DateInterval() {DateInterval.Day, DateInterval.WeekOfYear, DateInterval.Month}(Unit), Interval, Last)
     End Function
 
-    Private Sub ApplySettings()
-        WordWrap.Checked = My.Settings.WordWrap
+    Private Sub ApplyFont()
         If Detailed.Checked Then
             BCDbox.Font = New Font(My.Settings.DetailedFont, My.Settings.DetailedFontSize)
         Else
             BCDbox.Font = New Font(My.Settings.OverviewFont, My.Settings.OverviewFontSize)
         End If
+    End Sub
+
+    Private Sub ApplySettings()
+        ApplyFont()
+        WordWrap.Checked = My.Settings.WordWrap
         If My.Settings.WindowSave Then Size = New Size(My.Settings.WindowWidth, My.Settings.WindowHeight)
     End Sub
 
@@ -162,7 +166,7 @@ Partial Public Class EasyBCD
     ''' has passed since the newest file there.
     ''' </summary>
     Private Sub AutomatedBackup()
-        If Not My.Settings.BackupEnabled Then Exit Sub
+        If Not My.Settings.BackupEnabled OrElse My.Settings.BackupDirectory = "" Then Exit Sub
         Dim Folder As String = My.Settings.BackupDirectory
         IO.Directory.CreateDirectory(Folder)
         Dim Newest As Date = Date.MinValue
@@ -178,7 +182,7 @@ Partial Public Class EasyBCD
 
     Private Sub DisplayMode_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Overview.CheckedChanged, Detailed.CheckedChanged
         If Not CType(sender, RadioButton).Checked Then Exit Sub
-        ApplySettings()
+        ApplyFont()
         Tab0()
     End Sub
 
