@@ -1,22 +1,24 @@
 'Jobs 16, 17 and 18: the update check, Options, automated backup, and the Tools and Help menus.
 Public Class MenuTests
+    Private Served As String
 
     ''' <summary>
-    ''' Serves Version as the version text at the address it returns, for one request.
+    ''' Starts a server on 127.0.0.1 that answers each request with the version text in Served.
     ''' </summary>
-    Private Function Serve(ByVal Version As String) As String
-        Dim Listener As New Net.HttpListener
+    Private Function Serve(ByVal Listener As Net.HttpListener) As String
         Dim Port As Integer = New Random().Next(20000, 60000)
         Listener.Prefixes.Add("http://127.0.0.1:" & Port & "/")
         Listener.Start()
-        Listener.BeginGetContext(Sub(Result)
-                                     Dim Context = Listener.EndGetContext(Result)
-                                     Dim Bytes = Text.Encoding.ASCII.GetBytes(Version)
-                                     Context.Response.ContentLength64 = Bytes.Length
-                                     Context.Response.OutputStream.Write(Bytes, 0, Bytes.Length)
-                                     Context.Response.Close()
-                                     Listener.Close()
-                                 End Sub, Nothing)
+        Dim Answer As AsyncCallback = Nothing
+        Answer = Sub(Result)
+                     Dim Context = Listener.EndGetContext(Result)
+                     Dim Bytes = Text.Encoding.ASCII.GetBytes(Served)
+                     Context.Response.ContentLength64 = Bytes.Length
+                     Context.Response.OutputStream.Write(Bytes, 0, Bytes.Length)
+                     Context.Response.Close()
+                     Listener.BeginGetContext(Answer, Nothing)
+                 End Sub
+        Listener.BeginGetContext(Answer, Nothing)
         Return "http://127.0.0.1:" & Port & "/EasyBCD.ver"
     End Function
 
@@ -30,19 +32,22 @@ Public Class MenuTests
 
     <Fact>
     Public Sub UpdateChecksTellANewerVersionFromTheSameOne()
-        Dim Form = Start(Setup:=Sub()
-                                    Settings("UpdateURI") = Serve("99.0")
-                                    Settings.AutoUpdate = True
-                                End Sub)
-        Answer(DialogResult.OK)
-        AwaitUpdateCheck(Form)
-        Assert.Equal({"New Version Available"}, Dialogs)
-        Assert.True(Settings.LastUpdate > Now.AddMinutes(-1))
-        Settings("UpdateURI") = Serve(Global.EasyBCD.My.MyProject.Application.Info.Version.ToString())
-        Answer(DialogResult.OK)
-        Form.CheckForUpdatesToolStripMenuItem.PerformClick()
-        AwaitUpdateCheck(Form)
-        Assert.Equal({"New Version Available", "No Updates"}, Dialogs)
+        Using Listener As New Net.HttpListener
+            Served = "99.0"
+            Dim Form = Start(Setup:=Sub()
+                                        Settings("UpdateURI") = Serve(Listener)
+                                        Settings.AutoUpdate = True
+                                    End Sub)
+            Answer(DialogResult.OK)
+            AwaitUpdateCheck(Form)
+            Assert.Equal({"New Version Available"}, Dialogs)
+            Assert.True(Settings.LastUpdate > Now.AddMinutes(-1))
+            Served = Global.EasyBCD.My.MyProject.Application.Info.Version.ToString()
+            Answer(DialogResult.OK)
+            Form.CheckForUpdatesToolStripMenuItem.PerformClick()
+            AwaitUpdateCheck(Form)
+            Assert.Equal({"New Version Available", "No Updates"}, Dialogs)
+        End Using
     End Sub
 
     <Fact>
