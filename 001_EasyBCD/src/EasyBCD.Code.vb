@@ -313,11 +313,13 @@ Partial Public Class EasyBCD
 
     Private Sub Delete_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Delete.Click
         Dim i As Integer = EntryList.SelectedIndex
-        If i < 0 OrElse Not Ask("Are you sure you want to delete the entry """ & NameList(i) & """?") Then Exit Sub
+        If i < 0 Then Exit Sub
+        Dim Name As String = NameList(i)
+        If Not Ask("Are you sure you want to delete the entry """ & Name & """?") Then Exit Sub
         Edit("/delete " & IDList(i))
         RefreshBCD()
         Tab2()
-        Status("The entry """ & NameList(i) & """ was deleted.")
+        Status("The entry """ & Name & """ was deleted.")
     End Sub
 
     '----- Add/Remove Entries: Windows -----

@@ -57,6 +57,7 @@ Public Class ConfigureTests
         Form.Delete.PerformClick()
         Assert.DoesNotContain("identifier              {current}", Listing())
         Assert.Equal(1, Form.EntryList.Items.Count)
+        Assert.Equal("The entry ""Microsoft Windows Vista"" was deleted.", Form.StatusLabel.Text)
     End Sub
 
     <Fact>
