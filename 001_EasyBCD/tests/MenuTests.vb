@@ -72,6 +72,7 @@ Public Class MenuTests
         Assert.True(Form.BCDbox.WordWrap)
         Settings.Reload()
         Assert.True(Settings.WordWrap)
+        Assert.Equal("C:\Boot.ini", Settings.LegacyIni)
     End Sub
 
     <Fact>
