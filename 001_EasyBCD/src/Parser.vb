@@ -1,7 +1,7 @@
 Module Parser
     ''' <summary>
     ''' Reads the output of the process already started in Pr, so RedirectRun must run first. The
-    ''' summary is fed by two loops: the global settings come before the first loader header, and
+    ''' summary is fed by two loops: the global settings come before the first entry's header, and
     ''' the per-entry fields come after it.
     ''' </summary>
     Public Sub Parse(ByVal TextBox As RichTextBox)
@@ -10,6 +10,7 @@ Module Parser
         TextBox.Text = ""
         Do
             line = P.ReadLine
+            If line Is Nothing Then Exit Do
             ' The first error line says only that the store failed. The line after it tells an
             ' access failure apart from a missing bootloader.
             If line.StartsWith("The boot configuration data store could not be opened.") Or line.StartsWith("There was an error enumerating the boot configuration data entries.") Then
@@ -51,8 +52,8 @@ Module Parser
                 line = line.Remove(0, 24)
                 EasyBCD.CurTimeOut = CInt(line)
             End If
-        Loop Until line = "Windows Boot Loader" Or line = "Windows Legacy OS Loader"
-        Do
+        Loop Until line = "Windows Boot Loader" Or line = "Windows Legacy OS Loader" Or line = "Real-mode Boot Sector"
+        Do Until line Is Nothing
             ' Each identifier line opens a new entry. Every field below is stored at TotalNo - 1,
             ' so it must come after its entry's identifier.
             If line.StartsWith("identifier") Then
@@ -141,7 +142,7 @@ Module Parser
             End If
             line = P.ReadLine
             line = line
-        Loop Until line Is Nothing
+        Loop
         Dim i As Integer
         ' Replaces the default entry's identifier with its name. If no identifier matches, the raw
         ' identifier stays.

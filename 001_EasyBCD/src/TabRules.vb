@@ -48,12 +48,11 @@ Module TabRules
         Dim i As Integer
         For i = 0 To EasyBCD.TotalNo - 1
             EasyBCD.EntryList.Items.Add(EasyBCD.NameList(i))
-            ' These buttons start disabled until a row is selected. With no entries the loop body
-            ' never runs, so they keep their previous state.
-            EasyBCD.MoveUp.Enabled = False
-            EasyBCD.Delete.Enabled = False
-            EasyBCD.MoveDown.Enabled = False
         Next
+        ' These buttons start disabled until a row is selected, also when there are no entries.
+        EasyBCD.MoveUp.Enabled = False
+        EasyBCD.Delete.Enabled = False
+        EasyBCD.MoveDown.Enabled = False
         If EasyBCD.NeoGrub_Installed = True Then
             EasyBCD.NGTalk.Text = "NeoGrub is currently installed. The boot configuration file is located at " & EasyBCD.BootDevice & "\NST\menu.lst - Use the Configure button below to modify it."
             EasyBCD.NeoGrub.Text = "    Remove NeoGrub"

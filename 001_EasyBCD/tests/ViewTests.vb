@@ -18,6 +18,10 @@ Public Class ViewTests
         Assert.Contains("Default OS: {missing}", Form.BCDbox.Text)
         Assert.Equal("Deleted Partition", Form.DeviceList(0))
         Assert.Equal("Active Boot Partition", Form.OSDeviceList(0))
+        'A store whose only entry is a boot sector.
+        Form = Start(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "sector-store.json"))
+        Assert.Contains("Default OS: Linux", Form.BCDbox.Text)
+        Assert.Equal("C:", Form.BootDevice)
     End Sub
 
     <Fact>
