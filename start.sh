@@ -17,7 +17,9 @@ EasyBCD)
   exec mono "$top/001_EasyBCD/src/bin/Debug/net48/EasyBCD.exe" ;;
 FileDownloaderTester)
   dotnet build "$top/002_FileDownloaderTester/src" -v q -nologo >/dev/null
-  python3 "$top/stubs/serve-setup" "$top/stubs/Setup.sample" > "$run/server.port" &
+  export XDG_CONFIG_HOME="$run/config"
+  rm -f "$run/server.port"
+  python3 "$top/stubs/serve-setup" "$top/stubs/Setup.sample" "$XDG_CONFIG_HOME/.mono/new-certs/Trust" > "$run/server.port" &
   server=$!
   trap 'kill $server' EXIT
   while [ ! -s "$run/server.port" ]; do sleep 0.1; done

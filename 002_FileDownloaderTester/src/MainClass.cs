@@ -22,7 +22,7 @@ namespace FileDownloaderTester
 				Application.EnableVisualStyles();
 				Application.DoEvents();
 
-				string downAddress = (installed == Software.EasyBCD ? @"http://neosmart.net/downloads/software/EasyBCD/EasyBCD.exe" : @"http://dl.totalidea.com/files/public/tweakvi-basic-sfx.exe");
+				string downAddress = (installed == Software.EasyBCD ? @"https://neosmart.net/downloads/software/EasyBCD/EasyBCD.exe" : @"https://dl.totalidea.com/files/public/tweakvi-basic-sfx.exe");
 
 				DownloadURLCollection downloads = new DownloadURLCollection();
 				downloads.Add(new DownloadURL(downAddress, AppDomain.CurrentDomain.BaseDirectory + "Setup.exe"));
