@@ -1,4 +1,4 @@
-'Jobs 4, 5, 6 and 11: Configure BCD, existing entries and advanced options, read back from the store.
+'Configure BCD, existing entries and advanced options, read back from the store.
 Public Class ConfigureTests
 
     <Fact>

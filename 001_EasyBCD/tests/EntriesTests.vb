@@ -1,4 +1,4 @@
-'Jobs 7, 8, 9, 10 and 15: adding Windows, Linux/BSD and Mac entries, NeoGrub, and the help buttons.
+'Adding Windows, Linux/BSD and Mac entries, NeoGrub, and the help buttons.
 Public Class EntriesTests
 
     Private Function AddPage(ByVal Platform As Integer) As Global.EasyBCD.EasyBCD

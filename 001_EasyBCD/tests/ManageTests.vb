@@ -1,4 +1,4 @@
-'Jobs 12, 13 and 14: writing the MBR, backup and restore, and the utilities.
+'Writing the MBR, backup and restore, and the utilities.
 Public Class ManageTests
 
     <Fact>

@@ -1,4 +1,4 @@
-'Jobs 16, 17 and 18: the update check, Options, automated backup, and the Tools and Help menus.
+'The update check, Options, automated backup, and the Tools and Help menus.
 Public Class MenuTests
     Private Served As String
 

@@ -1,4 +1,4 @@
-'Jobs 1, 2, 3 and 19: the start, View Settings, the toolbox and pages, and the status line.
+'The start, View Settings, the toolbox and pages, and the status line.
 Public Class ViewTests
 
     <Fact>

@@ -3,7 +3,7 @@ using System.Diagnostics;
 using System.IO;
 using Xunit;
 
-// Job 20: the program, started as a user starts it, downloads its setup file, here from the
+// The program, started as a user starts it, downloads its setup file, here from the
 // stand-in server on 127.0.0.1, which http_proxy puts in the way of the address MainClass names.
 // The address is https: the server answers it with a certificate that it makes for the host and
 // puts in the trust folder of the program's own configuration folder.
