@@ -119,14 +119,12 @@ Module Parser
             If line.StartsWith("debug") Then
                 line = line.Remove(0, 24)
                 EasyBCD.KernelDebugList(EasyBCD.TotalNo - 1) = line
-                line = line
             End If
             ' "bootdebug" does not start with "debug", so kernel and boot debug values stay
             ' separate.
             If line.StartsWith("bootdebug") Then
                 line = line.Remove(0, 24)
                 EasyBCD.BootDebugList(EasyBCD.TotalNo - 1) = line
-                line = line
             End If
             If line.StartsWith("nointegritychecks") Then
                 line = line.Remove(0, 24)
@@ -141,7 +139,6 @@ Module Parser
                 EasyBCD.LimCPUList(EasyBCD.TotalNo - 1) = line
             End If
             line = P.ReadLine
-            line = line
         Loop
         Dim i As Integer
         ' Replaces the default entry's identifier with its name. If no identifier matches, the raw
